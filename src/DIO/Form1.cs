@@ -102,8 +102,8 @@ namespace DIO
 
             int TestNum = AIOWDM.GetNumCards();
 
-            FindCardsWDM();
             textBoxStatus.Text = "This sample demonstrates basic operation of the board.";
+            FindCardsWDM();
 
             // If the cards was found and initialized properly we can run the demo code
             if (RunFlag)
@@ -203,6 +203,7 @@ namespace DIO
                             // relies on.
                             qComboBoxEntry = String.Format("Port 0: {0,4:X}", (qBase & 0xfffe));
                             comboBoxPort.Text = qComboBoxEntry;
+                            comboBoxPort.Items.Add(qComboBoxEntry);
                             CardData.IsValid = true;
                             CardData.DeviceID = qDeviceID;
                             CardData.Base = qBase;
@@ -219,6 +220,7 @@ namespace DIO
                             labelCardName.Text = "PCI-AI12-16";
                             qComboBoxEntry = String.Format("Port 0: {0,4:X}", (qBase & 0xfffe));
                             comboBoxPort.Text = qComboBoxEntry;
+                            comboBoxPort.Items.Add(qComboBoxEntry);
                             CardData.IsValid = true;
                             CardData.DeviceID = qDeviceID;
                             CardData.Base = qBase;
@@ -389,7 +391,7 @@ namespace DIO
                 // Shifting left 4 and then arithmetic-shifting right 4 as Int16 copies bit 11 into
                 // the top nibble and drops the upper 4 bits of the raw word. For example, 0x07FF
                 // stays 2047.
-                UInt16 result = (UInt16)((Int16)(RetrieveADConversion(CardData.Base) << 4) >> 4);
+                Int16 result = (Int16)((Int16)(RetrieveADConversion(CardData.Base) << 4) >> 4);
                 float volts = (float)(result * 20.0 / 4095.0);
                 string SanityString = Convert.ToString(volts);
                 ChannelVolts[ADChannel].Text = SanityString;
@@ -497,7 +499,7 @@ namespace DIO
             // The last four characters of the entry are parsed as hex. An entry shorter than four
             // characters, or one not ending in hex digits, throws here.
             string portOffset = selectedPort.Substring(selectedPort.Length - 4);
-            Offset = (uint)Convert.ToInt32(portOffset, 16);
+            Offset = (uint)Convert.ToInt32(portOffset, 16) - (CardData.Base & 0xfffe);
             // Write program output message to the console
             textBoxStatus.Text += "\r\n New Port Selected: ";
             textBoxStatus.Text += selectedPort;

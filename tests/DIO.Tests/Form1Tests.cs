@@ -1,5 +1,4 @@
 using System;
-using System.Globalization;
 using System.Threading;
 using System.Windows.Forms;
 using DIO;
@@ -15,10 +14,10 @@ namespace DIO.Tests
         const string Volts = "1,-2.5,9.998,-10,0,3,-0.01,5,4,4,4,4,4,4,4,7";
         static readonly string[] Counts = { "205", "-512", "2047", "-2048", "0", "614", "-2", "1024", "819", "819", "819", "819", "819", "819", "819", "1433" };
 
-        static Form1 Start(string card, string volts = Volts)
+        static Form1 Start(string card)
         {
             Environment.SetEnvironmentVariable("AIOWDM_CARD", card);
-            Environment.SetEnvironmentVariable("AIOWDM_VOLTS", volts);
+            Environment.SetEnvironmentVariable("AIOWDM_VOLTS", Volts);
             var form = new Form1();
             form.Show();
             return form;
@@ -58,7 +57,7 @@ namespace DIO.Tests
             {
                 Assert.Equal(n < channels ? Counts[n] : "", form.ChannelCounts[n].Text);
                 if (n < channels)
-                    Assert.Equal(int.Parse(Counts[n]) * 20.0 / 4095.0, double.Parse(form.ChannelVolts[n].Text, CultureInfo.CurrentCulture), 4);
+                    Assert.Equal(int.Parse(Counts[n]) * 20.0 / 4095.0, double.Parse(form.ChannelVolts[n].Text), 4);
                 else
                     Assert.Equal("", form.ChannelVolts[n].Text);
             }

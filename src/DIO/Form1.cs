@@ -152,6 +152,7 @@ namespace DIO
         private void FindCardsWDM()
         {
             bool CardFound = false;
+            int qCardNum = 0;
 
             char[] ioChannels = new Char[256];
 
@@ -207,6 +208,7 @@ namespace DIO
                             CardData.IsValid = true;
                             CardData.DeviceID = qDeviceID;
                             CardData.Base = qBase;
+                            qCardNum = CardNum;
                             Channels = 16;
                             CardFound = true;
 
@@ -224,10 +226,11 @@ namespace DIO
                             CardData.IsValid = true;
                             CardData.DeviceID = qDeviceID;
                             CardData.Base = qBase;
+                            qCardNum = CardNum;
                             Channels = 16;
                             CardFound = true;
 
-                            UseFIFO = (qDeviceID == 0xECA8) ? 0 : 1;
+                            UseFIFO = (qDeviceID == 0xACA8) ? 0 : 1;
                             break;
                     }
                 }
@@ -253,9 +256,9 @@ namespace DIO
                 // below are relative to it.
                 Offset = PortOffsets[0]; // Set beginning of the port 
                 CardData.IsSelected = true; // Use this card for Perform I/O button
-                // The search loop leaves CardNum equal to NumCards, so this decrement sets it to
-                // the last enumerated index. All relative port calls use CardNum.
-                CardNum--;
+                // CardNum is set to the index of the supported card kept above. All relative port
+                // calls use CardNum.
+                CardNum = qCardNum;
             }
 
         }

@@ -1,7 +1,8 @@
 // Stand-in for AIOWDMNet, the .NET wrapper of the analog input card's driver: there is no card
-// and no driver here. It simulates one card from two settings, read at each call:
-// AIOWDM_CARD, the card's PCI device ID in hex (unset or empty: no card), and AIOWDM_VOLTS,
-// comma-separated volts on inputs 0..15 (a missing value is 0).
+// and no driver here. It simulates the cards from two settings, read at each call:
+// AIOWDM_CARD, the cards' PCI device IDs in hex, comma-separated in enumeration order (unset or
+// empty: no card), and AIOWDM_VOLTS, comma-separated volts on inputs 0..15 (a missing value is 0).
+// Only the first card answers as the analog input card; the ports of the others read 0.
 using System;
 using System.Collections.Generic;
 using System.Globalization;
@@ -18,9 +19,9 @@ namespace AIOWDMNet
         static readonly int[] scanSlots = { -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1, -1 };
         static readonly Queue<ushort> fifo = new Queue<ushort>();
 
-        static string Card
+        static string[] Cards
         {
-            get { return Environment.GetEnvironmentVariable("AIOWDM_CARD"); }
+            get { return (Environment.GetEnvironmentVariable("AIOWDM_CARD") ?? "").Split(new[] { ',' }, StringSplitOptions.RemoveEmptyEntries); }
         }
 
         public static byte InPortB(uint port)
@@ -30,7 +31,7 @@ namespace AIOWDMNet
 
         public static int GetNumCards()
         {
-            return string.IsNullOrEmpty(Card) ? 0 : 1;
+            return Cards.Length;
         }
 
         public static uint QueryCardInfo(int cardNum, out uint deviceId, out uint baseAddress, out uint nameSize, out string name)
@@ -39,8 +40,8 @@ namespace AIOWDMNet
             name = "";
             if (cardNum < 0 || cardNum >= GetNumCards())
                 return 1;
-            deviceId = Convert.ToUInt32(Card, 16);
-            baseAddress = CardBase;
+            deviceId = Convert.ToUInt32(Cards[cardNum], 16);
+            baseAddress = CardBase + (uint)cardNum * 0x100;
             name = "PCI";
             nameSize = (uint)name.Length;
             return 0;

@@ -73,6 +73,7 @@ namespace DIO.Tests
             Assert.Equal("Port 0: E000", Find<ComboBox>(form, "comboBoxPort").Text);
             Assert.Equal("This sample demonstrates basic operation of the board.", Find<TextBox>(form, "textBoxStatus").Text);
             Assert.Equal("8", Find<ComboBox>(form, "comboBoxNumChan").Text);
+            Assert.Equal(0, form.UseFIFO);
             Stop(form);
         }
 
@@ -98,6 +99,8 @@ namespace DIO.Tests
         [Theory]
         [InlineData("ECAA")]
         [InlineData("ECA9")]
+        // The supported card is not the last one enumerated; the other card's ports read 0.
+        [InlineData("ECAA,1234")]
         public void ReadsInputsUntilStopped(string card)
         {
             var form = Start(card);

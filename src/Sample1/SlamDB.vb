@@ -145,11 +145,11 @@ Module SlamDB
     ''' call.
     ''' </summary>
     Declare Function dbfClose Lib "SLAM32.DLL" Alias "__TDB007" (ByVal pFile As Integer) As Integer
-    Declare Function dbfIndexCreate Lib "SLAM32.DLL" Alias "__TDB008" (ByVal pFile As Integer, ByVal szName As String, ByVal uPos As Long, ByVal uLen As Long, ByVal nType As Integer, ByVal nTranslate As Integer, ByVal nDuplicates As Integer, ByVal pKeys As Integer) As Integer
+    Declare Function dbfIndexCreate Lib "SLAM32.DLL" Alias "__TDB008" (ByVal pFile As Integer, ByVal szName As String, ByVal uPos As Integer, ByVal uLen As Integer, ByVal nType As Integer, ByVal nTranslate As Integer, ByVal nDuplicates As Integer, ByVal pKeys As Integer) As Integer
     Declare Function dbfEnumerate Lib "SLAM32.DLL" Alias "__TDB033" (ByVal hCallback As Integer, ByVal lParam As Integer) As Integer
     Declare Function dbfIndexDeleteAll Lib "SLAM32.DLL" Alias "__TDB010" (ByVal pFile As Integer) As Integer
     Declare Function dbfIndexDelete Lib "SLAM32.DLL" Alias "__TDB009" (ByVal pFile As Integer, ByVal szName As String) As Integer
-    Declare Function dbfDeleteRecord Lib "SLAM32.DLL" Alias "__TDB029" (ByVal pFile As Integer, ByVal uRecord As Long) As Integer
+    Declare Function dbfDeleteRecord Lib "SLAM32.DLL" Alias "__TDB029" (ByVal pFile As Integer, ByVal uRecord As Integer) As Integer
     ''' <summary>
     ''' This takes no file handle, so the code it returns is not bound to one open file.
     ''' </summary>
@@ -165,55 +165,55 @@ Module SlamDB
     ''' hDataPtr is a raw pointer to caller memory, and uSize is ByRef so the call can write a size
     ''' back.
     ''' </summary>
-    Declare Function dbfGetRecord Lib "SLAM32.DLL" Alias "__TDB028" (ByVal pFile As Integer, ByVal uRecord As Long, ByVal hDataPtr As IntPtr, ByRef uSize As Long) As Integer
-    Declare Function dbfGetRecordEx Lib "SLAM32.DLL" Alias "__TDB027" (ByVal pFile As Integer, ByVal uRecord As Long, ByVal hDataPtr As IntPtr, ByRef uSize As Long, ByVal szKey As String, ByVal szIndex As String) As Integer
+    Declare Function dbfGetRecord Lib "SLAM32.DLL" Alias "__TDB028" (ByVal pFile As Integer, ByVal uRecord As Integer, ByVal hDataPtr As IntPtr, ByRef uSize As Long) As Integer
+    Declare Function dbfGetRecordEx Lib "SLAM32.DLL" Alias "__TDB027" (ByVal pFile As Integer, ByVal uRecord As Integer, ByVal hDataPtr As IntPtr, ByRef uSize As Long, ByVal szKey As String, ByVal szIndex As String) As Integer
     Declare Function dbfGetUserData Lib "SLAM32.DLL" Alias "__TDB039" (ByVal pFile As Integer, ByVal hDataPtr As IntPtr, ByRef uSize As Long) As Integer
     Declare Function dbfIndexEnum Lib "SLAM32.DLL" Alias "__TDB055" (ByVal pFile As Integer, ByVal hCallback As Integer, ByVal lParam As Integer) As Integer
     Declare Function dbfIndexProperty Lib "SLAM32.DLL" Alias "__TDB056" (ByVal pFile As Integer, ByVal szIndex As String, ByVal nProperty As Integer, ByRef uValue As Long) As Integer
     Declare Function dbfIsIndex Lib "SLAM32.DLL" Alias "__TDB011" (ByVal pFile As Integer, ByVal szName As String) As Integer
-    Declare Function dbfIsLocked Lib "SLAM32.DLL" Alias "__TDB021" (ByVal pFile As Integer, ByVal uRecord As Long) As Integer
-    Declare Function dbfKeyToRecord Lib "SLAM32.DLL" Alias "__TDB015" (ByVal pFile As Integer, ByVal szName As String, ByVal uKey As Long, ByRef uRecord As Long) As Integer
-    Declare Function dbfKeyValue Lib "SLAM32.DLL" Alias "__TDB012" (ByVal pFile As Integer, ByVal szName As String, ByVal uKey As Long, ByVal hDataPtr As IntPtr) As Integer
+    Declare Function dbfIsLocked Lib "SLAM32.DLL" Alias "__TDB021" (ByVal pFile As Integer, ByVal uRecord As Integer) As Integer
+    Declare Function dbfKeyToRecord Lib "SLAM32.DLL" Alias "__TDB015" (ByVal pFile As Integer, ByVal szName As String, ByVal uKey As Integer, ByRef uRecord As Long) As Integer
+    Declare Function dbfKeyValue Lib "SLAM32.DLL" Alias "__TDB012" (ByVal pFile As Integer, ByVal szName As String, ByVal uKey As Integer, ByVal hDataPtr As IntPtr) As Integer
     Declare Function dbfLastFunction Lib "SLAM32.DLL" Alias "__TDB004" (ByVal pFile As Integer, ByRef szFunction As String) As Integer
     Declare Function dbfLastWrite Lib "SLAM32.DLL" Alias "__TDB031" (ByVal pFile As Integer, ByRef ttBuf As Long, ByRef nUser As Integer) As Integer
-    Declare Function dbfLock Lib "SLAM32.DLL" Alias "__TDB017" (ByVal pFile As Integer, ByVal uRecord As Long) As Integer
-    Declare Function dbfLockInfo Lib "SLAM32.DLL" Alias "__TDB022" (ByVal pFile As Integer, ByVal uRecord As Long, ByRef nUser As Integer) As Integer
+    Declare Function dbfLock Lib "SLAM32.DLL" Alias "__TDB017" (ByVal pFile As Integer, ByVal uRecord As Integer) As Integer
+    Declare Function dbfLockInfo Lib "SLAM32.DLL" Alias "__TDB022" (ByVal pFile As Integer, ByVal uRecord As Integer, ByRef nUser As Integer) As Integer
     ''' <summary>
     ''' uArray is ByRef Long, so only the address of a single Long crosses the boundary. uCount
     ''' states how many values the call should use.
     ''' </summary>
-    Declare Function dbfLockRange Lib "SLAM32.DLL" Alias "__TDB018" (ByVal pFile As Integer, ByRef uArray As Long, ByVal uCount As Long) As Integer
+    Declare Function dbfLockRange Lib "SLAM32.DLL" Alias "__TDB018" (ByVal pFile As Integer, ByRef uArray As Long, ByVal uCount As Integer) As Integer
     Declare Function dbfLogging Lib "SLAM32.DLL" Alias "__TDB053" (ByVal pFile As Integer, ByVal nLogMode As Integer, ByVal szLogFile As String, ByVal nReset As Integer) As Integer
     Declare Function dbfNotifyProc Lib "SLAM32.DLL" Alias "__TDB044" (ByVal pFile As Integer, ByVal hCallback As Integer, ByVal hWnd As Integer, ByVal lParam As Integer) As Integer
     Declare Function dbfNotifySend Lib "SLAM32.DLL" Alias "__TDB058" (ByVal pFile As Integer, ByVal nParamOverride As Integer, ByVal lParam As Integer) As Integer
     Declare Function dbfOpen Lib "SLAM32.DLL" Alias "__TDB006" (ByVal szFile As String) As Integer
-    Declare Function dbfOpenEx Lib "SLAM32.DLL" Alias "__TDB005" (ByVal szFile As String, ByVal nNoCreate As Integer, ByVal nReadOnly As Integer, ByVal nMultiUser As Integer, ByVal uTableSize As Long, ByVal dwTimeOut As Integer) As Integer
+    Declare Function dbfOpenEx Lib "SLAM32.DLL" Alias "__TDB005" (ByVal szFile As String, ByVal nNoCreate As Integer, ByVal nReadOnly As Integer, ByVal nMultiUser As Integer, ByVal uTableSize As Integer, ByVal dwTimeOut As Integer) As Integer
     Declare Function dbfPack Lib "SLAM32.DLL" Alias "__TDB023" (ByVal pFile As Integer, ByVal szBackupFile As String) As Integer
     Declare Function dbfProperty Lib "SLAM32.DLL" Alias "__TDB030" (ByVal pFile As Integer, ByVal nProperty As Integer, ByRef uValue As Long) As Integer
-    Declare Function dbfRecordToKey Lib "SLAM32.DLL" Alias "__TDB016" (ByVal pFile As Integer, ByVal szName As String, ByVal uRecord As Long, ByRef uKey As Long) As Integer
+    Declare Function dbfRecordToKey Lib "SLAM32.DLL" Alias "__TDB016" (ByVal pFile As Integer, ByVal szName As String, ByVal uRecord As Integer, ByRef uKey As Long) As Integer
     Declare Function dbfRegister Lib "SLAM32.DLL" Alias "__TDB046" (ByVal szKey As String) As Integer
     Declare Function dbfRepair Lib "SLAM32.DLL" Alias "__TDB024" (ByVal szDatabase As String, ByVal szNewFile As String, ByVal nWriteText As Integer, ByVal pKeys As Integer, ByRef uSavedRecs As Long) As Integer
-    Declare Function dbfReset Lib "SLAM32.DLL" Alias "__TDB040" (ByVal pFile As Integer, ByVal uTableSize As Long) As Integer
+    Declare Function dbfReset Lib "SLAM32.DLL" Alias "__TDB040" (ByVal pFile As Integer, ByVal uTableSize As Integer) As Integer
     Declare Sub dbfResetError Lib "SLAM32.DLL" Alias "__TDB001" ()
-    Declare Function dbfSearch Lib "SLAM32.DLL" Alias "__TDB014" (ByVal pFile As Integer, ByVal uStartRec As Long, ByVal hDataPtr As IntPtr, ByVal uSize As Long, ByVal uPos As Long, ByVal uLen As Long, ByVal pKeys As Integer, ByVal RESERVED As Integer, ByVal hCallback As Integer, ByVal lParam As Integer, ByRef uRet As Long) As Integer
-    Declare Function dbfSeek Lib "SLAM32.DLL" Alias "__TDB013" (ByVal pFile As Integer, ByVal szName As String, ByVal hDataPtr As IntPtr, ByVal RESERVED As Integer, ByVal uStartKey As Long, ByRef uRetKey As Long) As Integer
+    Declare Function dbfSearch Lib "SLAM32.DLL" Alias "__TDB014" (ByVal pFile As Integer, ByVal uStartRec As Integer, ByVal hDataPtr As IntPtr, ByVal uSize As Integer, ByVal uPos As Integer, ByVal uLen As Integer, ByVal pKeys As Integer, ByVal RESERVED As Integer, ByVal hCallback As Integer, ByVal lParam As Integer, ByRef uRet As Long) As Integer
+    Declare Function dbfSeek Lib "SLAM32.DLL" Alias "__TDB013" (ByVal pFile As Integer, ByVal szName As String, ByVal hDataPtr As IntPtr, ByVal RESERVED As Integer, ByVal uStartKey As Integer, ByRef uRetKey As Long) As Integer
     Declare Function dbfSendMessage Lib "SLAM32.DLL" Alias "__TDB042" (ByVal pFile As Integer, ByVal nUser As Integer, ByVal szMessage As String) As Integer
     ''' <summary>
     ''' uRetRec is ByRef, so the call can report a record number back to the caller.
     ''' </summary>
-    Declare Function dbfSetRecord Lib "SLAM32.DLL" Alias "__TDB026" (ByVal pFile As Integer, ByVal uRecord As Long, ByVal hDataPtr As IntPtr, ByVal uSize As Long, ByRef uRetRec As Long) As Integer
-    Declare Function dbfSetRecordEx Lib "SLAM32.DLL" Alias "__TDB025" (ByVal pFile As Integer, ByVal uRecord As Long, ByVal hDataPtr As IntPtr, ByVal uSize As Long, ByVal nInsert As Integer, ByVal szKey As String, ByVal nCompress As Integer, ByVal nRatio As Integer, ByVal szIndex As String, ByRef uRetRec As Long) As Integer
-    Declare Function dbfSetUserData Lib "SLAM32.DLL" Alias "__TDB038" (ByVal pFile As Integer, ByVal hDataPtr As IntPtr, ByVal uSize As Long) As Integer
-    Declare Function dbfTimeAdd Lib "SLAM32.DLL" Alias "__TDB048" (ByVal ttTime As Long, ByVal uDays As Long, ByVal uHours As Long, ByVal uMinutes As Long, ByVal uSeconds As Long, ByRef ttNewTime As Long) As Integer
+    Declare Function dbfSetRecord Lib "SLAM32.DLL" Alias "__TDB026" (ByVal pFile As Integer, ByVal uRecord As Integer, ByVal hDataPtr As IntPtr, ByVal uSize As Integer, ByRef uRetRec As Long) As Integer
+    Declare Function dbfSetRecordEx Lib "SLAM32.DLL" Alias "__TDB025" (ByVal pFile As Integer, ByVal uRecord As Integer, ByVal hDataPtr As IntPtr, ByVal uSize As Integer, ByVal nInsert As Integer, ByVal szKey As String, ByVal nCompress As Integer, ByVal nRatio As Integer, ByVal szIndex As String, ByRef uRetRec As Long) As Integer
+    Declare Function dbfSetUserData Lib "SLAM32.DLL" Alias "__TDB038" (ByVal pFile As Integer, ByVal hDataPtr As IntPtr, ByVal uSize As Integer) As Integer
+    Declare Function dbfTimeAdd Lib "SLAM32.DLL" Alias "__TDB048" (ByVal ttTime As Long, ByVal uDays As Integer, ByVal uHours As Integer, ByVal uMinutes As Integer, ByVal uSeconds As Integer, ByRef ttNewTime As Long) As Integer
     Declare Function dbfTimeComponents Lib "SLAM32.DLL" Alias "__TDB049" (ByVal ttTime As Long, ByRef uYear As Long, ByRef uMonth As Long, ByRef uDay As Long, ByRef nDayOfWeek As Integer, ByRef uHour As Long, ByRef uMinute As Long, ByRef uSecond As Long, ByVal nComponents As Integer) As Integer
     Declare Function dbfTimeDiff Lib "SLAM32.DLL" Alias "__TDB051" (ByVal ttTime1 As Long, ByVal ttTime2 As Long, ByRef uDays As Long, ByRef uHours As Long, ByRef uMinutes As Long, ByRef uSeconds As Long, ByVal nComponents As Integer) As Integer
     Declare Function dbfTimeFormat Lib "SLAM32.DLL" Alias "__TDB041" (ByVal ttTime As Long, ByVal szTimeFmt As String, ByVal szDateFmt As String, ByRef szBuffer As String, ByVal nLocalTime As Integer, ByVal dwLocale As Integer) As Integer
-    Declare Function dbfTimeMake Lib "SLAM32.DLL" Alias "__TDB050" (ByVal uYear As Long, ByVal uMonth As Long, ByVal uDay As Long, ByVal uHour As Long, ByVal uMinute As Long, ByVal uSecond As Long, ByVal nComponents As Integer, ByRef ttNewTime As Long) As Integer
+    Declare Function dbfTimeMake Lib "SLAM32.DLL" Alias "__TDB050" (ByVal uYear As Integer, ByVal uMonth As Integer, ByVal uDay As Integer, ByVal uHour As Integer, ByVal uMinute As Integer, ByVal uSecond As Integer, ByVal nComponents As Integer, ByRef ttNewTime As Long) As Integer
     Declare Function dbfTimeNow Lib "SLAM32.DLL" Alias "__TDB047" (ByRef ttNewTime As Long, ByVal nLocalTime As Integer) As Integer
     Declare Function dbfTimeProperty Lib "SLAM32.DLL" Alias "__TDB052" (ByVal ttTime As Long, ByVal nProperty As Integer) As Integer
     Declare Function dbfTimer Lib "SLAM32.DLL" Alias "__TDB062" (ByVal pFile As Integer) As Integer
-    Declare Function dbfUnlock Lib "SLAM32.DLL" Alias "__TDB019" (ByVal pFile As Integer, ByVal uRecord As Long, ByVal nForce As Integer) As Integer
-    Declare Function dbfUnlockRange Lib "SLAM32.DLL" Alias "__TDB020" (ByVal pFile As Integer, ByRef uArray As Long, ByVal uCount As Long) As Integer
+    Declare Function dbfUnlock Lib "SLAM32.DLL" Alias "__TDB019" (ByVal pFile As Integer, ByVal uRecord As Integer, ByVal nForce As Integer) As Integer
+    Declare Function dbfUnlockRange Lib "SLAM32.DLL" Alias "__TDB020" (ByVal pFile As Integer, ByRef uArray As Long, ByVal uCount As Integer) As Integer
     Declare Function dbfUserClear Lib "SLAM32.DLL" Alias "__TDB032" (ByVal pFile As Integer, ByVal dwTimeOut As Integer) As Integer
     Declare Function dbfUserEdit Lib "SLAM32.DLL" Alias "__TDB054" (ByVal pFile As Integer, ByVal szName As String, ByVal szComputer As String) As Integer
     Declare Function dbfUserEnum Lib "SLAM32.DLL" Alias "__TDB034" (ByVal pFile As Integer, ByVal hCallback As Integer, ByVal lParam As Integer) As Integer

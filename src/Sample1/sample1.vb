@@ -43,6 +43,7 @@ Module sample1
         'Add/Replace first record with data.
         
         dbfSetRecord(pFile, 0, pData, nLen, uRet)
+        Marshal.FreeCoTaskMem(pData)
     
         'Close the database file to clear any locks and close the file.
         dbfClose(pFile)

@@ -31,7 +31,7 @@ int32_t __TDB006(const char *szFile)
 }
 
 /* dbfSetRecord */
-int32_t __TDB026(int32_t pFile, int64_t uRecord, void *hDataPtr, int64_t uSize, int64_t *uRetRec)
+int32_t __TDB026(int32_t pFile, int32_t uRecord, void *hDataPtr, int32_t uSize, int64_t *uRetRec)
 {
     (void)pFile; (void)uRecord; (void)hDataPtr; (void)uSize; (void)uRetRec;
     return last_error = DBFERROR_UNREGISTERED;

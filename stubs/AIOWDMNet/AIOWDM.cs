@@ -41,7 +41,7 @@ namespace AIOWDMNet
             if (cardNum < 0 || cardNum >= GetNumCards())
                 return 1;
             deviceId = Convert.ToUInt32(Cards[cardNum], 16);
-            baseAddress = CardBase + (uint)cardNum * 0x100;
+            baseAddress = CardBase;
             name = "PCI";
             nameSize = (uint)name.Length;
             return 0;

@@ -209,7 +209,7 @@ namespace DIO
                             CardData.DeviceID = qDeviceID;
                             CardData.Base = qBase;
                             qCardNum = CardNum;
-                            Channels = 16;
+                            Channels = numAnalogInputs;
                             CardFound = true;
 
                             // Device 0xECA9 is read one conversion at a time and 0xECAA through
@@ -227,7 +227,7 @@ namespace DIO
                             CardData.DeviceID = qDeviceID;
                             CardData.Base = qBase;
                             qCardNum = CardNum;
-                            Channels = 16;
+                            Channels = numAnalogInputs;
                             CardFound = true;
 
                             UseFIFO = (qDeviceID == 0xACA8) ? 0 : 1;
@@ -295,7 +295,7 @@ namespace DIO
         private void UpdateGUIStateFifo()
         {
             byte ADChannel;
-            Byte nChans = ((byte)(comboBoxNumChan.SelectedIndex == 0 ? 8 : 16));
+            Byte nChans = (byte)(comboBoxNumChan.SelectedIndex == 0 ? 8 : numAnalogInputs);
 
             ResetFifos(CardData.Base);
             SetFifoChannels(CardData.Base);
@@ -357,9 +357,9 @@ namespace DIO
             DisableCounters(CardData.Base);
 
             byte ADChannel;
-            Byte nChans = ((byte)(comboBoxNumChan.SelectedIndex == 0 ? 8 : 16));
+            Byte nChans = (byte)(comboBoxNumChan.SelectedIndex == 0 ? 8 : numAnalogInputs);
 
-            for (ADChannel = 0; ADChannel < 16; ADChannel++)
+            for (ADChannel = 0; ADChannel < numAnalogInputs; ADChannel++)
             {
                 // Channels above the selected count are blanked instead of read, so a switch from
                 // 16 to 8 clears the upper boxes.

@@ -100,8 +100,6 @@ namespace DIO
                 System.Windows.Forms.MessageBox.Show(" AIOWDM.SYS not detected.\n Please copy AIOWDM.SYS into [Windows]/system32/drivers and re-run this sample.\n Ensure that a board is installed properly.", "Warning");
             }
 
-            int TestNum = AIOWDM.GetNumCards();
-
             textBoxStatus.Text = "This sample demonstrates basic operation of the board.";
             FindCardsWDM();
 
@@ -154,13 +152,9 @@ namespace DIO
             bool CardFound = false;
             int qCardNum = 0;
 
-            char[] ioChannels = new Char[256];
-
             UInt32 qDeviceID, qBase;
 
             UInt32 qDeviceIDSize = 256;
-
-            UInt16[] ChanData = new UInt16[256];
 
             // RunFlag starts true and is cleared only when no card, or no supported card, is
             // found.
@@ -318,7 +312,7 @@ namespace DIO
             // until that bit clears. It may run zero times if the bit is already clear.
             while ((AIOWDM.RelInPortB(CardNum, Offset + 0x04) & 0x02) == 0x02)
             {
-                UInt16 result = AIOWDM.RelInPort(CardNum, (uint)(Offset));
+                UInt16 result = AIOWDM.RelInPort(CardNum, Offset);
                 // The low 12 bits are a two's-complement count. For example, 0x0FFF is 4095, which
                 // is above 2047, so ORing with 0xF000 gives -1; 0x0800 gives -2048 and 0x07FF
                 // stays 2047.
@@ -333,7 +327,7 @@ namespace DIO
 
                 // The scale is 20/4095 volts per count. For example, 2047 gives about 9.998 V,
                 // -2048 about -10.002 V and 0 gives 0 V.
-                float volts = (float)(20.0 * (((double)signedResult) / 4095.0));
+                float volts = (float)(20.0 * (signedResult / 4095.0));
 
                 if (ADChannel >= nChans)
                 {
@@ -342,10 +336,8 @@ namespace DIO
                 }
                 else
                 {
-                    String SanityString = Convert.ToString(volts);
-                    ChannelVolts[ADChannel].Text = SanityString;
-                    SanityString = Convert.ToString(signedResult);
-                    ChannelCounts[ADChannel].Text = SanityString;
+                    ChannelVolts[ADChannel].Text = Convert.ToString(volts);
+                    ChannelCounts[ADChannel].Text = Convert.ToString(signedResult);
                 }
             }
         }
@@ -396,16 +388,14 @@ namespace DIO
                 // stays 2047.
                 Int16 result = (Int16)((Int16)(RetrieveADConversion(CardData.Base) << 4) >> 4);
                 float volts = (float)(result * 20.0 / 4095.0);
-                string SanityString = Convert.ToString(volts);
-                ChannelVolts[ADChannel].Text = SanityString;
-                SanityString = Convert.ToString(result);
-                ChannelCounts[ADChannel].Text = SanityString;
+                ChannelVolts[ADChannel].Text = Convert.ToString(volts);
+                ChannelCounts[ADChannel].Text = Convert.ToString(result);
             }
         }
 
         private void SetChannel(UInt32 BASE, byte channel)
         {
-            AIOWDM.RelOutPort(CardNum, (uint)(Offset + 0x02), (ushort)(byte)(channel << 4));
+            AIOWDM.RelOutPort(CardNum, Offset + 0x02, (ushort)(channel << 4));
         }
 
         private void StartConversion(UInt32 BASE)

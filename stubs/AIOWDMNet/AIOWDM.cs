@@ -24,7 +24,7 @@ namespace AIOWDMNet
             get { return (Environment.GetEnvironmentVariable("AIOWDM_CARD") ?? "").Split(new[] { ',' }, StringSplitOptions.RemoveEmptyEntries); }
         }
 
-        public static byte InPortB(uint port)
+        public static ushort InPortB(uint port)
         {
             return 0;
         }
